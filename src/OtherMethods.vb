@@ -14,11 +14,11 @@ Module OtherMethods
 
         Else
             Result = False
-            PF = New ServerLauncher()
+            PF = ServerLauncher
             ' Blocks until the window closes; only an Abort result ends the application.
             PF.ShowDialog()
             Result = (PF.DialogResult = System.Windows.Forms.DialogResult.Abort)
-            ' Cleared so the next call opens a fresh window.
+            ' Cleared so the next call shows the window again (a new one once it is disposed).
             PF = Nothing
             If Result Then
                 vServerLauncher.OtherMethods.ExitApplication()

@@ -47,6 +47,10 @@ Public Class ServerLauncher
 
     Public mouse_offset As Point
 
+    Private Sub ServerLauncher_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouse_offset = New Point(-e.X, -e.Y)
+    End Sub
+
     Private Sub ServerLauncher_MouseMove(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.MouseEventArgs) _
     Handles Me.MouseMove
@@ -327,6 +331,7 @@ Public Class ServerLauncher
     Private Sub ButtonExtract_Click(sender As System.Object, e As System.EventArgs) Handles ButtonExtract.Click
         Dim UnzipFiles As New Decompression
         UnzipFiles.UnzipFiles()
+        ExtractionForm.Show()
     End Sub
 
     Private Sub ButtonServerSettings_Click(sender As System.Object, e As System.EventArgs) Handles ButtonServerSettings.Click

@@ -13,6 +13,10 @@ Partial Public Class ServerSetup
         End Get
     End Property
 
+    Private Sub ServerSetup_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+        mouse_offset = New Point(-e.X, -e.Y)
+    End Sub
+
     Private Sub ServerSetup_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         ' The form follows the cursor only while the left button is held. The new location is the
         ' screen cursor plus mouse_offset: for a cursor at (500, 300) and an offset of (-20, -10),
