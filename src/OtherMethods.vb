@@ -14,11 +14,13 @@ Module OtherMethods
 
         Else
             Result = False
-            PF = ServerLauncher
+            PF = New ServerLauncher()
+            ' The default instance (My.Forms) that Decompression and ExtractionForm read is this window.
+            My.Forms.m_ServerLauncher = PF
             ' Blocks until the window closes; only an Abort result ends the application.
             PF.ShowDialog()
             Result = (PF.DialogResult = System.Windows.Forms.DialogResult.Abort)
-            ' Cleared so the next call shows the window again (a new one once it is disposed).
+            ' Cleared so the next call opens a fresh window.
             PF = Nothing
             If Result Then
                 vServerLauncher.OtherMethods.ExitApplication()

@@ -4,11 +4,9 @@
 Module Program
 
     Private WithEvents Tray As NotifyIcon
-    Private Ending As Boolean
 
     Sub Main()
         Tray = New NotifyIcon With {.Icon = My.Resources.TrayIcon, .Text = "vServerLauncher", .Visible = True}
-        AddHandler ServerLauncher.FormClosing, Sub() Ending = True
         AddHandler Application.Idle, AddressOf FirstShow
         Application.Run()
         Tray.Dispose()
@@ -23,10 +21,10 @@ Module Program
         ShowWindow()
     End Sub
 
-    ' Under Mono the window's own loop takes the quit message of the close box's Application.Exit;
-    ' once the window has closed, a second one ends the loop of Main.
+    ' Under Mono the window's own loop takes the quit message of the close box's Application.Exit,
+    ' which closes and disposes the window (a hidden one is kept); a second one ends the loop of Main.
     Private Sub ShowWindow()
         OtherMethods.ShowDialog()
-        If Ending Then Application.ExitThread()
+        If My.Forms.m_ServerLauncher.IsDisposed Then Application.ExitThread()
     End Sub
 End Module

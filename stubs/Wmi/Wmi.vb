@@ -17,9 +17,20 @@ Public Class WmiService
     Public Function ExecQuery(ByVal query As String) As IEnumerable(Of String)
         Dim name As String = Regex.Match(query, "Name\s*=\s*'([^']*)'", RegexOptions.IgnoreCase).Groups(1).Value
         Dim found As New List(Of String)
-        For Each p As Process In Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(name))
-            found.Add(name)
+        For Each p As Process In Process.GetProcesses()
+            If String.Equals(ImageName(p), name, StringComparison.OrdinalIgnoreCase) Then found.Add(name)
         Next
         Return found
+    End Function
+
+    ' The program's file name; for a program run by the Mono runtime, that of the .exe it runs.
+    Private Shared Function ImageName(ByVal p As Process) As String
+        Try
+            For Each arg As String In IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Split(ChrW(0))
+                If arg.EndsWith(".exe", StringComparison.OrdinalIgnoreCase) Then Return IO.Path.GetFileName(arg)
+            Next
+        Catch ex As Exception
+        End Try
+        Return p.ProcessName & ".exe"
     End Function
 End Class

@@ -1,0 +1,150 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Answers the program's message boxes and file dialogs as a user would, from a timer on the
+''' window's thread, and records each message box's text.
+''' </summary>
+Friend Class Ui
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    Public ReadOnly Picks As New Queue(Of String)
+    Private WithEvents Timer As New System.Windows.Forms.Timer With {.Interval = 30}
+    Private Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
+    Public Sub New(ParamArray answers() As DialogResult)
+        For Each a In answers
+            Me.Answers.Enqueue(a)
+        Next
+        Timer.Start()
+    End Sub
+
+    Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible OrElse f.DialogResult <> DialogResult.None Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.No)
+            ElseIf f.GetType().Name = "DialogForm" Then
+                Dim dialog As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
+                If TypeOf dialog Is FolderBrowserDialog Then DirectCast(dialog, FolderBrowserDialog).SelectedPath = Picks.Dequeue()
+                If TypeOf dialog Is FileDialog Then DirectCast(dialog, FileDialog).FileName = Picks.Dequeue()
+                f.DialogResult = DialogResult.OK
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Timer.Dispose()
+    End Sub
+
+    ''' <summary>Pumps the window's messages until the condition holds.</summary>
+    Public Shared Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
+        Dim limit = DateTime.Now.AddSeconds(seconds)
+        While Not condition()
+            If DateTime.Now > limit Then Throw New TimeoutException()
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    Public Shared Function Ctl(Of T)(owner As Object, name As String) As T
+        Return CType(owner.GetType().GetProperty(name, Hidden).GetValue(owner), T)
+    End Function
+
+    ''' <summary>Clicks a control through its own Click event, as the mouse does.</summary>
+    Public Shared Sub Click(owner As Object, name As String)
+        Dim target As Object = Ctl(Of Object)(owner, name)
+        target.GetType().GetMethod("OnClick", Hidden).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    Public Shared Function TempDir() As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "vsl-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    Public Shared Function BinDir() As String
+        Return AppDomain.CurrentDomain.BaseDirectory
+    End Function
+End Class
+
+''' <summary>The stand-in HTTP server, started on this machine for a test; the program reaches it as its proxy.</summary>
+Friend Class Server
+    Implements IDisposable
+
+    Public ReadOnly Root As String = Ui.TempDir()
+    Private ReadOnly process As Process
+
+    Public Sub New()
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        process = Process.Start(New ProcessStartInfo(Path.Combine(Ui.BinDir(), "StubServer.exe"), port & " """ & Root & """") With {.UseShellExecute = False})
+        Ui.WaitFor(Function()
+                       Try
+                           Using client As New TcpClient("127.0.0.1", port)
+                               Return True
+                           End Using
+                       Catch ex As SocketException
+                           Return False
+                       End Try
+                   End Function)
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
+    End Sub
+
+    Public Sub Put(url As String, data() As Byte)
+        Dim address As New Uri(url)
+        Dim file = Path.Combine(Root, address.Host, address.AbsolutePath.TrimStart("/"c))
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        IO.File.WriteAllBytes(file, data)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not process.HasExited Then process.Kill()
+        process.WaitForExit()
+    End Sub
+End Class
+
+''' <summary>
+''' Base of the window tests: the window's synchronization context, the answering Ui, and fresh
+''' default forms for each test, since each test may run on another thread.
+''' </summary>
+Public MustInherit Class UiTest
+    Implements IDisposable
+
+    Friend ReadOnly Ui As Ui
+
+    Protected Sub New()
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Ui = New Ui()
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        With Forms
+            .ServerLauncher = Nothing
+            .ServerSetup = Nothing
+            .Settings = Nothing
+            .ExtractionForm = Nothing
+            .UpdateForm = Nothing
+        End With
+        Ui.Dispose()
+    End Sub
+End Class
+
+Friend Module App
+    ''' <summary>The program's default forms (My.Forms).</summary>
+    Friend ReadOnly Property Forms As vServerLauncher.My.MyProject.MyForms
+        Get
+            Return vServerLauncher.My.MyProject.Forms
+        End Get
+    End Property
+End Module
