@@ -163,21 +163,20 @@ Public Class ServerSetupTests
     <Fact>
     Public Sub FlagRules_NoneCheckedGives00_SomeCheckedJoinTheirBits()
         Dim window = Setup()
-        window.CheckCombatFlags()
-        window.CheckMagicFlags()
-        window.CheckNPCAISettings()
-        window.CheckExperimentalFlags()
-        window.CheckOptionFlags()
+        Dim checkAll = Sub()
+                           window.CheckCombatFlags()
+                           window.CheckMagicFlags()
+                           window.CheckNPCAISettings()
+                           window.CheckExperimentalFlags()
+                           window.CheckOptionFlags()
+                       End Sub
+        checkAll()
         Assert.Equal({"00", "00", "00", "00", "00"}, {window.CombatFlags, window.MagicFlags, window.NPCAI, window.Experimental, window.OptionFlags})
         For Each box In {window.CheckBoxCombatNotRotatePlayer, window.CheckBoxTargetedHit, window.CheckBoxPrecast, window.CheckBoxNoFieldsOverWalls, window.CheckBoxPathfinding,
                          window.CheckBoxMoveObstacles, window.CheckBoxNewTriggers, window.CheckBoxEFSpecific, window.CheckBoxCommandSysMsgs, window.CheckBoxOFSpecific}
             box.Checked = True
         Next
-        window.CheckCombatFlags()
-        window.CheckMagicFlags()
-        window.CheckNPCAISettings()
-        window.CheckExperimentalFlags()
-        window.CheckOptionFlags()
+        checkAll()
         Assert.Equal("01|02000|", window.CombatFlags)
         Assert.Equal("02|080|", window.MagicFlags)
         Assert.Equal("01|0200|", window.NPCAI)

@@ -1,9 +1,8 @@
 ' Stand-in for WinRAR, which this machine lacks: it takes the command line ExtractionForm gives
-' it, X "archive" "folder", and unpacks a .zip (System.IO.Compression) or a .tar.gz (handed on to
-' tar) into the folder. "WinRAR.exe /register" writes its own open command under the registry key
+' it, X "archive" "folder", and unpacks a .zip (through the Shell32 stand-in) or a .tar.gz (handed
+' on to tar) into the folder. "WinRAR.exe /register" writes its own open command under the registry key
 ' HKEY_CLASSES_ROOT\WinRAR\Shell\Open\Command, where ExtractionForm looks for it.
 Imports System.IO
-Imports System.IO.Compression
 
 Module WinRAR
     Function Main(ByVal args() As String) As Integer
@@ -16,13 +15,8 @@ Module WinRAR
         Dim folder As String = args(2).Replace("\", "/")
         Directory.CreateDirectory(folder)
         If archive.EndsWith(".zip", StringComparison.OrdinalIgnoreCase) Then
-            Using zip As ZipArchive = ZipFile.OpenRead(archive)
-                For Each entry As ZipArchiveEntry In zip.Entries
-                    Dim target As String = Path.Combine(folder, entry.FullName)
-                    Directory.CreateDirectory(Path.GetDirectoryName(target))
-                    If entry.Name <> "" Then entry.ExtractToFile(target, True)
-                Next
-            End Using
+            Dim shell As New Shell32.Shell()
+            shell.NameSpace(folder).CopyHere(shell.NameSpace(archive).Items())
             Return 0
         End If
         Dim tar As Process = Process.Start(New ProcessStartInfo("tar", "-xzf """ & archive & """ -C """ & folder & """") With {.UseShellExecute = False})
