@@ -149,15 +149,21 @@ Public Class ServerSetupTests
     End Sub
 
     <Fact>
-    Public Sub Closing_StoresTheElevenSettings()
+    Public Sub Closing_StoresTheElevenSettings_WhichComeBackAfterASave()
         Dim window = Setup()
         window.TextBoxSphereIni.Text = "/s/Sphere.ini"
         window.TextBoxWebsite.Text = "site"
         window.Close()
         Dim stored = vServerLauncher.My.MySettings.Default.TBSetting
         Assert.Equal(11, stored.Count)
-        Assert.Equal({"/s/Sphere.ini", "", "", "", "", "", "TestShard", "127.0.0.1", "2593", "me@myemail.com", "site"}, stored.Cast(Of String))
+        Dim expected = {"/s/Sphere.ini", "", "", "", "", "", "TestShard", "127.0.0.1", "2593", "me@myemail.com", "site"}
+        Assert.Equal(expected, stored.Cast(Of String))
+        vServerLauncher.My.MySettings.Default.Save()
         stored.Clear()
+        vServerLauncher.My.MySettings.Default.Reload()
+        Assert.Equal(expected, vServerLauncher.My.MySettings.Default.TBSetting.Cast(Of String))
+        vServerLauncher.My.MySettings.Default.TBSetting.Clear()
+        vServerLauncher.My.MySettings.Default.Save()
     End Sub
 
     <Fact>
