@@ -44,13 +44,18 @@ Public Class ServerSetupTests
     End Sub
 
     <Fact>
-    Public Sub BrowseButton_AndBoxClick_PickTheUOFolder()
+    Public Sub BrowseButtons_AndBoxClicks_PickTheFiles_AndTheUOFolder()
         Dim window = Setup()
-        Dim pairs = {("ButtonBrowseUO", window.TextBoxUODirectory), ("TextBoxUODirectory", window.TextBoxUODirectory)}
+        Dim pairs = {("ButtonBrowseIni", window.TextBoxSphereIni), ("ButtonBrowseTables", window.TextBoxTables), ("ButtonBrowseServTriggers", window.TextBoxServTriggers),
+                     ("ButtonBrowseAccounts", window.TextBoxAccounts), ("ButtonBrowseSphereService", window.TextBoxSphereService), ("ButtonBrowseUO", window.TextBoxUODirectory),
+                     ("TextBoxSphereIni", window.TextBoxSphereIni), ("TextBoxTables", window.TextBoxTables), ("TextBoxServTriggers", window.TextBoxServTriggers),
+                     ("TextBoxAccounts", window.TextBoxAccounts), ("TextBoxSphereService", window.TextBoxSphereService), ("TextBoxUODirectory", window.TextBoxUODirectory)}
         For Each pair In pairs
-            Ui.Picks.Enqueue("/picked/" & pair.Item1)
+            Dim picked = Path.Combine(Folder, pair.Item1)
+            If pair.Item2 Is window.TextBoxUODirectory Then Directory.CreateDirectory(picked) Else File.WriteAllText(picked, "")
+            Ui.Picks.Enqueue(picked)
             Ui.Click(window, pair.Item1)
-            Assert.Equal("/picked/" & pair.Item1, pair.Item2.Text)
+            Assert.Equal(picked, pair.Item2.Text)
         Next
     End Sub
 

@@ -35,8 +35,13 @@ Friend Class Ui
             ElseIf f.GetType().Name = "DialogForm" Then
                 Dim dialog As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
                 If TypeOf dialog Is FolderBrowserDialog Then DirectCast(dialog, FolderBrowserDialog).SelectedPath = Picks.Dequeue()
-                If TypeOf dialog Is FileDialog Then DirectCast(dialog, FileDialog).FileName = Picks.Dequeue()
-                f.DialogResult = DialogResult.OK
+                If TypeOf dialog Is FileDialog Then
+                    ' Typed into the file name box and opened, as a user does.
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dialog), ComboBox).Text = Picks.Dequeue()
+                    CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button).PerformClick()
+                Else
+                    f.DialogResult = DialogResult.OK
+                End If
             End If
         Next
     End Sub
