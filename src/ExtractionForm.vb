@@ -64,7 +64,7 @@ Public Class ExtractionForm
             .FileName = ConvertText
             .Arguments = ExeExtractArg
             .WindowStyle = ProcessWindowStyle.Hidden
-            .WorkingDirectory = ServerLauncher.LabelFileLocation.Text & "\"
+            .WorkingDirectory = ServerLauncher.LabelFileLocation.Text
         End With
 
         Dim exeProcess As New Process()
@@ -94,7 +94,7 @@ Public Class ExtractionForm
             .FileName = ConvertText
             .Arguments = vscpExtractArg
             .WindowStyle = ProcessWindowStyle.Hidden
-            .WorkingDirectory = ServerLauncher.LabelFileLocation.Text & "\"
+            .WorkingDirectory = ServerLauncher.LabelFileLocation.Text
         End With
 
         Dim vscpProcess As New Process()
@@ -124,7 +124,7 @@ Public Class ExtractionForm
             .FileName = ConvertText
             .Arguments = axisExtractArg
             .WindowStyle = ProcessWindowStyle.Hidden
-            .WorkingDirectory = ServerLauncher.LabelFileLocation.Text & "\"
+            .WorkingDirectory = ServerLauncher.LabelFileLocation.Text
         End With
 
         Dim axisProcess As New Process()

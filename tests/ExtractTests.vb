@@ -45,7 +45,7 @@ Public Class ExtractTests
     End Sub
 
     <Fact>
-    Public Sub WinRarButtons_UnpackTheScripts_AndEachSaysCompleted()
+    Public Sub WinRarButtons_UnpackScriptsExecutableVscpAndAxis()
         Dim register = Process.Start(New ProcessStartInfo(Path.Combine(Ui.BinDir(), "WinRAR.exe"), "/register") With {.UseShellExecute = False})
         register.WaitForExit()
         Dim folder = SphereFolder("spherewin32.zip", "vscp.zip", "axis.zip")
@@ -59,9 +59,10 @@ Public Class ExtractTests
         For Each button In {"ButtonRarExtractScripts", "ButtonRarExtractExe", "ButtonRarExtractVscp", "ButtonRarExtractAxis"}
             Ui.Click(extraction, button)
         Next
-        ' Under Mono the other three buttons' working folder (the sphere folder with a trailing
-        ' backslash) keeps WinRAR from starting; only the scripts button unpacks here.
-        Ui.WaitFor(Function() Ui.Messages.Count = 5 AndAlso File.Exists(Path.Combine(scripts, "sphere_serv_triggers.scp")))
+        Ui.WaitFor(Function() Ui.Messages.Count = 5 AndAlso File.Exists(Path.Combine(scripts, "sphere_serv_triggers.scp")) AndAlso
+                       File.Exists(Path.Combine(folder, "spherewin32", "readme.txt")) AndAlso
+                       File.Exists(Path.Combine(folder, "tools", "vscp", "readme.txt")) AndAlso
+                       File.Exists(Path.Combine(folder, "tools", "axis", "readme.txt")))
         Assert.All(Ui.Messages.Skip(1), Sub(m) Assert.Equal("Extraction completed", m))
     End Sub
 
