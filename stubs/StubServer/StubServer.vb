@@ -29,39 +29,44 @@ Module StubServer
             Using client
                 Dim stream As NetworkStream = client.GetStream()
                 Dim reader As New StreamReader(stream, Encoding.ASCII)
-                Dim request() As String = reader.ReadLine().Split(" "c)
-                Dim host As String = ""
-                Dim line As String = reader.ReadLine()
-                While Not String.IsNullOrEmpty(line)
-                    If line.StartsWith("Host:", StringComparison.OrdinalIgnoreCase) Then host = line.Substring(5).Trim().Split(":"c)(0)
-                    line = reader.ReadLine()
-                End While
-                Dim target As String = request(1)
-                If target.StartsWith("http://") Then
-                    Dim url As New Uri(target)
-                    host = url.Host
-                    target = url.AbsolutePath
-                End If
+                ' Keeps the connection for the client's next request, as HTTP/1.1 clients expect.
+                Dim requestLine As String = reader.ReadLine()
+                While requestLine IsNot Nothing
+                    Dim request() As String = requestLine.Split(" "c)
+                    Dim host As String = ""
+                    Dim line As String = reader.ReadLine()
+                    While Not String.IsNullOrEmpty(line)
+                        If line.StartsWith("Host:", StringComparison.OrdinalIgnoreCase) Then host = line.Substring(5).Trim().Split(":"c)(0)
+                        line = reader.ReadLine()
+                    End While
+                    Dim target As String = request(1)
+                    If target.StartsWith("http://") Then
+                        Dim url As New Uri(target)
+                        host = url.Host
+                        target = url.AbsolutePath
+                    End If
 
-                Dim body As Stream
-                Dim status As String = "200 OK"
-                Dim file As String = Path.Combine(Root, host, Uri.UnescapeDataString(target.TrimStart("/"c)))
-                If host = "automation.whatismyip.com" Then
-                    body = New MemoryStream(Encoding.ASCII.GetBytes(CType(client.Client.RemoteEndPoint, IPEndPoint).Address.ToString()))
-                ElseIf IO.File.Exists(file) Then
-                    body = IO.File.OpenRead(file)
-                Else
-                    status = "404 Not Found"
-                    body = New MemoryStream(Encoding.ASCII.GetBytes("Not found"))
-                End If
-                Using body
-                    Dim header As String = "HTTP/1.1 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf &
-                        "Content-Type: application/octet-stream" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf
-                    Dim headerBytes() As Byte = Encoding.ASCII.GetBytes(header)
-                    stream.Write(headerBytes, 0, headerBytes.Length)
-                    If request(0) <> "HEAD" Then body.CopyTo(stream)
-                End Using
-                Console.WriteLine(request(0) & " " & host & target & " " & status)
+                    Dim body As Stream
+                    Dim status As String = "200 OK"
+                    Dim file As String = Path.Combine(Root, host, Uri.UnescapeDataString(target.TrimStart("/"c)))
+                    If host = "automation.whatismyip.com" Then
+                        body = New MemoryStream(Encoding.ASCII.GetBytes(CType(client.Client.RemoteEndPoint, IPEndPoint).Address.ToString()))
+                    ElseIf IO.File.Exists(file) Then
+                        body = IO.File.OpenRead(file)
+                    Else
+                        status = "404 Not Found"
+                        body = New MemoryStream(Encoding.ASCII.GetBytes("Not found"))
+                    End If
+                    Using body
+                        Dim header As String = "HTTP/1.1 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf &
+                            "Content-Type: application/octet-stream" & vbCrLf & vbCrLf
+                        Dim headerBytes() As Byte = Encoding.ASCII.GetBytes(header)
+                        stream.Write(headerBytes, 0, headerBytes.Length)
+                        If request(0) <> "HEAD" Then body.CopyTo(stream)
+                    End Using
+                    Console.WriteLine(request(0) & " " & host & target & " " & status)
+                    requestLine = reader.ReadLine()
+                End While
             End Using
         Catch ex As Exception
             Console.WriteLine("Failed: " & ex.Message)
