@@ -265,23 +265,31 @@ Partial Public Class ServerSetup
             End If
 
             ' Open Source Files
-            Dim SphereFileIni As StreamReader = New StreamReader(TextBoxSphereIni.Text)
-            Settings.Ini.Text = SphereFileIni.ReadToEnd()
-            SphereFileIni.Close()
+            ' A missing or locked file shows a message and disables the groups above again.
+            Try
+                Dim SphereFileIni As StreamReader = New StreamReader(TextBoxSphereIni.Text)
+                Settings.Ini.Text = SphereFileIni.ReadToEnd()
+                SphereFileIni.Close()
 
-            ' A missing or locked file throws out of this handler. By that point the groups above
-            ' are already enabled and earlier files already loaded.
-            Dim SphereFileTables As StreamReader = New StreamReader(TextBoxTables.Text)
-            Settings.Tables.Text = SphereFileTables.ReadToEnd()
-            SphereFileTables.Close()
+                Dim SphereFileTables As StreamReader = New StreamReader(TextBoxTables.Text)
+                Settings.Tables.Text = SphereFileTables.ReadToEnd()
+                SphereFileTables.Close()
 
-            Dim SphereFileServTriggers As StreamReader = New StreamReader(TextBoxServTriggers.Text)
-            Settings.ServTriggers.Text = SphereFileServTriggers.ReadToEnd()
-            SphereFileServTriggers.Close()
+                Dim SphereFileServTriggers As StreamReader = New StreamReader(TextBoxServTriggers.Text)
+                Settings.ServTriggers.Text = SphereFileServTriggers.ReadToEnd()
+                SphereFileServTriggers.Close()
 
-            Dim SphereFileAccounts As StreamReader = New StreamReader(TextBoxAccounts.Text)
-            Settings.Accounts.Text = SphereFileAccounts.ReadToEnd()
-            SphereFileAccounts.Close()
+                Dim SphereFileAccounts As StreamReader = New StreamReader(TextBoxAccounts.Text)
+                Settings.Accounts.Text = SphereFileAccounts.ReadToEnd()
+                SphereFileAccounts.Close()
+            Catch ex As Exception
+                MsgBox("Can't open the file" & vbNewLine & ex.Message, MsgBoxStyle.Exclamation)
+                GroupBoxSphere.Enabled = False
+                GroupBoxAdminAcc.Enabled = False
+                GroupBoxIniSettings.Enabled = False
+                GroupBoxIniSettings2.Enabled = False
+                GroupBoxIniSettings3.Enabled = False
+            End Try
         End If
     End Sub
 

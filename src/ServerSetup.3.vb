@@ -36,31 +36,31 @@ Partial Public Class ServerSetup
                     builderIni.Append("AGREE=1" & ControlChars.NewLine)
 
                     ' === Línea 17: Nombre del servidor, depende de lo que ponga el usuario.
-                ElseIf k = 16 And Settings.Ini.Lines.ElementAt(16).Contains("ServName=") Then
+                ElseIf k = 16 AndAlso Settings.Ini.Lines.ElementAt(16).Contains("ServName=") Then
                     builderIni.Append("ServName=" & TextBoxServName.Text & ControlChars.NewLine)
 
                     ' === Línea 19: ServIP=192.168.0.100
-                ElseIf k = 18 And Settings.Ini.Lines.ElementAt(18).Contains("ServIP=") Then
+                ElseIf k = 18 AndAlso Settings.Ini.Lines.ElementAt(18).Contains("ServIP=") Then
                     builderIni.Append("ServIP=" & TextBoxServIP.Text & ControlChars.NewLine)
 
                     ' === Línea 21: El puerto. Por defecto 2593. Parece que cuando más alto lo pongas, mejor.
-                ElseIf k = 20 And Settings.Ini.Lines.ElementAt(20).Contains("ServPort=") Then
+                ElseIf k = 20 AndAlso Settings.Ini.Lines.ElementAt(20).Contains("ServPort=") Then
                     builderIni.Append("ServPort=" & NumericUpDownServPort.Text & ControlChars.NewLine)
 
                     ' === Línea 24. La dirección de correo electrónico del preparador del servidor o en su caso, de una peña o lo que sea.
-                ElseIf k = 23 And Settings.Ini.Lines.ElementAt(23).Contains("AdminEmail=") Then
+                ElseIf k = 23 AndAlso Settings.Ini.Lines.ElementAt(23).Contains("AdminEmail=") Then
                     builderIni.Append("AdminEmail=" & TextBoxAdminMail.Text & ControlChars.NewLine)
 
                     ' === Línea 26. Página web del servidor.
-                ElseIf k = 25 And Settings.Ini.Lines.ElementAt(25).Contains("URL=") Then
+                ElseIf k = 25 AndAlso Settings.Ini.Lines.ElementAt(25).Contains("URL=") Then
                     builderIni.Append("URL=" & TextBoxWebsite.Text & ControlChars.NewLine)
 
                     ' === Línea 61: MulFiles  Directorio donde tiene el juego los archivos Mul.
-                ElseIf k = 60 And Settings.Ini.Lines.ElementAt(60).Contains("MulFiles=") Then
+                ElseIf k = 60 AndAlso Settings.Ini.Lines.ElementAt(60).Contains("MulFiles=") Then
                     builderIni.Append("MulFiles=" & TextBoxUODirectory.Text & ControlChars.NewLine)
 
                     ' === Linea 101: AccApp=6
-                ElseIf k = 100 And Settings.Ini.Lines.ElementAt(100).Contains("AccApp=") Then
+                ElseIf k = 100 AndAlso Settings.Ini.Lines.ElementAt(100).Contains("AccApp=") Then
 
                     '=== Si está seleccionado el radiobutton...
                     If RadioButtonClosed.Checked Then
@@ -81,7 +81,7 @@ Partial Public Class ServerSetup
                     End If
 
                     '=== Línea 180: AutoResDisp=7
-                ElseIf k = 179 And Settings.Ini.Lines.ElementAt(179).Contains("AutoResDisp=") Then
+                ElseIf k = 179 AndAlso Settings.Ini.Lines.ElementAt(179).Contains("AutoResDisp=") Then
                     If DomainUpDownUOExpansion.Text = "High Seas" Then
                         builderIni.Append("AutoResDisp=8" & ControlChars.NewLine)
 
@@ -112,7 +112,7 @@ Partial Public Class ServerSetup
                     End If
 
                     '=== Línea 272: CombatFlags
-                ElseIf k = 271 And Settings.Ini.Lines.ElementAt(271).Contains("CombatFlags") Then
+                ElseIf k = 271 AndAlso Settings.Ini.Lines.ElementAt(271).Contains("CombatFlags") Then
 
                     'Si está seleccionado predefinido.
                     If RadioButtonCombatDefault.Checked Then
@@ -133,7 +133,7 @@ Partial Public Class ServerSetup
                     End If
 
                     '=== Línea 283: MagicFlags
-                ElseIf k = 282 And Settings.Ini.Lines.ElementAt(282).Contains("MagicFlags") Then
+                ElseIf k = 282 AndAlso Settings.Ini.Lines.ElementAt(282).Contains("MagicFlags") Then
 
                     If RadioButtonMagicDefault.Checked Then
                         builderIni.Append("//MagicFlags=0" & ControlChars.NewLine)
@@ -150,7 +150,7 @@ Partial Public Class ServerSetup
                     End If
 
                     ' === Línea 404: NPCAI=    Editable
-                ElseIf k = 403 And Settings.Ini.Lines.ElementAt(403).Contains("NPCAI") Then
+                ElseIf k = 403 AndAlso Settings.Ini.Lines.ElementAt(403).Contains("NPCAI") Then
 
                     If RadioButtonAIDefault.Checked Then
 
@@ -167,7 +167,7 @@ Partial Public Class ServerSetup
                     End If
 
                     ' === 504: Experimental=00000 
-                ElseIf k = 503 And Settings.Ini.Lines.ElementAt(503).Contains("Experimental") Then
+                ElseIf k = 503 AndAlso Settings.Ini.Lines.ElementAt(503).Contains("Experimental") Then
 
                     If RadioButtonEFDefault.Checked Then
                         builderIni.Append("Experimental=00000" + ControlChars.NewLine)
@@ -183,7 +183,7 @@ Partial Public Class ServerSetup
 
 
                     ' === Línea 522: OptionFlags     Acepta 64bits.
-                ElseIf k = 521 And Settings.Ini.Lines.ElementAt(521).Contains("OptionFlags") Then
+                ElseIf k = 521 AndAlso Settings.Ini.Lines.ElementAt(521).Contains("OptionFlags") Then
 
                     If RadioButtonOFDefault.Checked Then
                         builderIni.Append("OptionFlags=08|0200" & ControlChars.NewLine)
@@ -201,7 +201,7 @@ Partial Public Class ServerSetup
 
 
                     ' === Línea 526: FeatureT2A = 01||02|04  Sólo válidas con bit64.
-                ElseIf k = 526 And Settings.Ini.Lines.ElementAt(526).Contains("FeatureT2A =") Then
+                ElseIf k = 526 AndAlso Settings.Ini.Lines.ElementAt(526).Contains("FeatureT2A =") Then
 
                     If CheckBoxFeatureT2A.Checked Then
                         builderIni.Append("FeatureT2A = 01|02" & ControlChars.NewLine)
@@ -211,7 +211,7 @@ Partial Public Class ServerSetup
                     End If
 
                     ' === Linea 531: FeatureLBR = 01||02|04  Sólo válidas con bit64.
-                ElseIf k = 531 And Settings.Ini.Lines.ElementAt(531).Contains("FeatureLBR =") Then
+                ElseIf k = 531 AndAlso Settings.Ini.Lines.ElementAt(531).Contains("FeatureLBR =") Then
 
                     If CheckBoxFeatureLBR.Checked Then
                         builderIni.Append("FeatureLBR = 01|02" & ControlChars.NewLine)
@@ -221,7 +221,7 @@ Partial Public Class ServerSetup
                     End If
 
                     ' === Línea 538: FeatureAOS = 01|02|04|08|10  Sólo válidas con bit64.
-                ElseIf k = 538 And Settings.Ini.Lines.ElementAt(538).Contains("FeatureAOS =") Then
+                ElseIf k = 538 AndAlso Settings.Ini.Lines.ElementAt(538).Contains("FeatureAOS =") Then
 
                     If CheckBoxFeatureAOS.Checked Then
                         builderIni.Append("FeatureAOS = 01|02|04|08" & ControlChars.NewLine)
@@ -231,7 +231,7 @@ Partial Public Class ServerSetup
                     End If
 
                     ' === Línea 543 : FeatureSE = 01|02|04
-                ElseIf k = 543 And Settings.Ini.Lines.ElementAt(543).Contains("FeatureSE =") Then
+                ElseIf k = 543 AndAlso Settings.Ini.Lines.ElementAt(543).Contains("FeatureSE =") Then
 
                     If CheckBoxFeatureSE.Checked Then
                         builderIni.Append("FeatureSE = 01|02" & ControlChars.NewLine)
@@ -241,7 +241,7 @@ Partial Public Class ServerSetup
                     End If
 
                     ' === 548 : FeatureML = 01||02|04
-                ElseIf k = 548 And Settings.Ini.Lines.ElementAt(548).Contains("FeatureML =") Then
+                ElseIf k = 548 AndAlso Settings.Ini.Lines.ElementAt(548).Contains("FeatureML =") Then
 
                     If CheckBoxFeatureML.Checked Then
                         builderIni.Append("FeatureML = 01|02" & ControlChars.NewLine)
@@ -251,7 +251,7 @@ Partial Public Class ServerSetup
                     End If
 
                     '=== Línea 553: FeatureKR = 01|02|04
-                ElseIf k = 553 And Settings.Ini.Lines.ElementAt(553).Contains("FeatureKR =") Then
+                ElseIf k = 553 AndAlso Settings.Ini.Lines.ElementAt(553).Contains("FeatureKR =") Then
 
                     If CheckBoxFeatureKR.Checked Then
                         builderIni.Append("FeatureKR = 01|02" & ControlChars.NewLine)
@@ -261,7 +261,7 @@ Partial Public Class ServerSetup
                     End If
 
                     '=== Línea 558: FeatureSA = 01|02
-                ElseIf k = 558 And Settings.Ini.Lines.ElementAt(558).Contains("FeatureSA =") Then
+                ElseIf k = 558 AndAlso Settings.Ini.Lines.ElementAt(558).Contains("FeatureSA =") Then
                     If CheckBoxFeatureSA.Checked Then
                         builderIni.Append("FeatureSA = 01" & ControlChars.NewLine)
                     Else
@@ -270,7 +270,7 @@ Partial Public Class ServerSetup
                     End If
 
                     '=== Línea 563 : FeatureExtra = 01 | 02
-                ElseIf k = 563 And Settings.Ini.Lines.ElementAt(563).Contains("FeatureExtra =") Then
+                ElseIf k = 563 AndAlso Settings.Ini.Lines.ElementAt(563).Contains("FeatureExtra =") Then
                     If CheckBoxFeatureExtra.Checked Then
                         builderIni.Append("FeatureExtra = 01|02" & ControlChars.NewLine)
                     Else
@@ -281,23 +281,23 @@ Partial Public Class ServerSetup
                     '=== Modificaciones en Sphere.ini ===
 
                     '=== Línea 838: Antes de [SERVERS] ponemos el nombre del servidor.
-                ElseIf k = 838 And Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
+                ElseIf k = 838 AndAlso Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
                     builderIni.Append(TextBoxServName.Text & ControlChars.NewLine)
 
                     '=== 839: ServIP.
-                ElseIf k = 839 And Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
+                ElseIf k = 839 AndAlso Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
                     builderIni.Append(TextBoxServIP.Text & ControlChars.NewLine)
 
                     '=== 840: ServPort
-                ElseIf k = 840 And Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
+                ElseIf k = 840 AndAlso Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
                     builderIni.Append(NumericUpDownServPort.Text & ControlChars.NewLine)
 
                     '=== 843. ServIP donde pone la IP Pública. 
-                ElseIf k = 843 And Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
+                ElseIf k = 843 AndAlso Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
                     builderIni.Append("//" & TextBoxExtIP.Text & ControlChars.NewLine)
 
                     '=== 844. ServPort donde pone la IP Pública. 
-                ElseIf k = 844 And Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
+                ElseIf k = 844 AndAlso Settings.Ini.Lines.ElementAt(837).Contains("[SERVERS]") Then
                     builderIni.Append("//" & NumericUpDownServPort.Text & ControlChars.NewLine)
 
                 Else
@@ -322,40 +322,40 @@ Partial Public Class ServerSetup
             For l = 0 To tables.Length - 1
 
                 ' === Línea 32 del calco: scripts/maps/sphere_map0_ml.scp
-                If l = 31 And Settings.Tables.Lines.ElementAt(31).Contains("scripts/maps/sphere_map0_ml.scp") Then
+                If l = 31 AndAlso Settings.Tables.Lines.ElementAt(31).Contains("scripts/maps/sphere_map0_ml.scp") Then
                     builderTables.Append("scripts/maps/sphere_map0_ml.scp" & ControlChars.NewLine)
 
                     ' === Línea 34 del calco: scripts/maps/sphere_map2.scp
-                ElseIf l = 33 And Settings.Tables.Lines.ElementAt(33).Contains("scripts/maps/sphere_map2.scp") Then
+                ElseIf l = 33 AndAlso Settings.Tables.Lines.ElementAt(33).Contains("scripts/maps/sphere_map2.scp") Then
                     builderTables.Append("scripts/maps/sphere_map2.scp" & ControlChars.NewLine)
 
                     ' === Línea 35 del Calco: scripts/maps/sphere_map3.scp
-                ElseIf l = 34 And Settings.Tables.Lines.ElementAt(34).Contains("scripts/maps/sphere_map3.scp") Then
+                ElseIf l = 34 AndAlso Settings.Tables.Lines.ElementAt(34).Contains("scripts/maps/sphere_map3.scp") Then
                     builderTables.Append("scripts/maps/sphere_map3.scp" & ControlChars.NewLine)
 
                     '=== 36 del calco: scripts/maps/sphere_map4.scp
-                ElseIf l = 35 And Settings.Tables.Lines.ElementAt(35).Contains("scripts/maps/sphere_map4.scp") Then
+                ElseIf l = 35 AndAlso Settings.Tables.Lines.ElementAt(35).Contains("scripts/maps/sphere_map4.scp") Then
                     builderTables.Append("scripts/maps/sphere_map4.scp" & ControlChars.NewLine)
 
                     '=== Inserto la línea scripts/maps/sphere_map5.scp
-                ElseIf l = 36 And Settings.Tables.Lines.ElementAt(36).Contains("scripts/maps/sphere_map5.scp") Then
+                ElseIf l = 36 AndAlso Settings.Tables.Lines.ElementAt(36).Contains("scripts/maps/sphere_map5.scp") Then
                     builderTables.Append("scripts/maps/sphere_map5.scp" & ControlChars.NewLine)
 
                     ' === Nota importante: Es la línea 38. En el IDE me marca la línea 39 porque entre scripts/maps/sphere_map5.scp y 	scripts/maps/sphere_map_points0_ml.scp hay un salto de línea. (#39).
-                ElseIf l = 38 And Settings.Tables.Lines.ElementAt(38).Contains("scripts/maps/sphere_map_points0_ml.scp") Then
+                ElseIf l = 38 AndAlso Settings.Tables.Lines.ElementAt(38).Contains("scripts/maps/sphere_map_points0_ml.scp") Then
                     builderTables.Append("scripts/maps/sphere_map_points0_ml.scp" + Chr(13) + Chr(10))
 
                     ' === Inserto la línea scripts/maps/sphere_map_points2.scp
-                ElseIf l = 40 And Settings.Tables.Lines.ElementAt(40).Contains("scripts/maps/sphere_map_points2.scp") Then
+                ElseIf l = 40 AndAlso Settings.Tables.Lines.ElementAt(40).Contains("scripts/maps/sphere_map_points2.scp") Then
                     builderTables.Append("scripts/maps/sphere_map_points2.scp" + Chr(13) + Chr(10))
 
-                ElseIf l = 41 And Settings.Tables.Lines.ElementAt(41).Contains("scripts/maps/sphere_map_points3.scp") Then
+                ElseIf l = 41 AndAlso Settings.Tables.Lines.ElementAt(41).Contains("scripts/maps/sphere_map_points3.scp") Then
                     builderTables.Append("scripts/maps/sphere_map_points3.scp" + Chr(13) + Chr(10))
 
-                ElseIf l = 42 And Settings.Tables.Lines.ElementAt(42).Contains("scripts/maps/sphere_map_points4.scp") Then
+                ElseIf l = 42 AndAlso Settings.Tables.Lines.ElementAt(42).Contains("scripts/maps/sphere_map_points4.scp") Then
                     builderTables.Append("scripts/maps/sphere_map_points4.scp" + Chr(13) + Chr(10))
 
-                ElseIf l = 43 And Settings.Tables.Lines.ElementAt(43).Contains("scripts/maps/sphere_map_points5.scp") Then
+                ElseIf l = 43 AndAlso Settings.Tables.Lines.ElementAt(43).Contains("scripts/maps/sphere_map_points5.scp") Then
                     builderTables.Append("scripts/maps/sphere_map_points5.scp" + Chr(13) + Chr(10))
 
                 Else
@@ -378,15 +378,15 @@ Partial Public Class ServerSetup
             For m = 0 To triggers.Length - 1
 
                 ' === Línea 36: SERV.SERVIP 127.0.0.1 : Función f_onaccount_login
-                If m = 36 And Settings.ServTriggers.Lines.ElementAt(35).Contains("[FUNCTION f_onaccount_login]") Then
+                If m = 36 AndAlso Settings.ServTriggers.Lines.ElementAt(35).Contains("[FUNCTION f_onaccount_login]") Then
                     builderTriggers.Append("SERV.SERVIP " & TextBoxExtIP.Text & ControlChars.NewLine)
 
                     '=== Línea 73: SERV.SERVIP 127.0.0.1 : Función f_onserver_start
-                ElseIf m = 72 And Settings.ServTriggers.Lines.ElementAt(63).Contains("[FUNCTION f_onserver_start]") Then
+                ElseIf m = 72 AndAlso Settings.ServTriggers.Lines.ElementAt(63).Contains("[FUNCTION f_onserver_start]") Then
                     builderTriggers.Append("SERV.SERVIP " & TextBoxExtIP.Text & ControlChars.NewLine)
 
                     '=== Línea 86 : SERV.SERVIP 127.0.0.1 : FUNCTION f_onserver_save_ok
-                ElseIf m = 85 And Settings.ServTriggers.Lines.ElementAt(84).Contains("[FUNCTION f_onserver_save_ok]") Then
+                ElseIf m = 85 AndAlso Settings.ServTriggers.Lines.ElementAt(84).Contains("[FUNCTION f_onserver_save_ok]") Then
                     builderTriggers.Append("SERV.SERVIP " & TextBoxExtIP.Text & ControlChars.NewLine)
 
                 Else

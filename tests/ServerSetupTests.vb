@@ -65,6 +65,10 @@ Public Class ServerSetupTests
         Assert.All(Groups(window), Sub(g) Assert.True(g.Enabled))
         Assert.False(window.GroupBoxCombatFlags.Enabled)
         Assert.Equal("ServName=TestShard", Forms.Settings.Ini.Lines(16))
+        File.Delete(window.TextBoxAccounts.Text)
+        Ui.Click(window, "ButtonContinue")
+        Assert.StartsWith("Can't open the file", Ui.Messages.Last())
+        Assert.All(Groups(window), Sub(g) Assert.False(g.Enabled))
         Ui.Click(window, "ButtonResetSettings")
         window.TextBoxSphereIni.Text = Path.Combine(Folder, "sphere.ini")
         Ui.Click(window, "ButtonContinue")
@@ -123,6 +127,15 @@ Public Class ServerSetupTests
         Assert.Equal({"[boss]", "PLEVEL=7", "PASSWORD=pw"}, File.ReadAllLines(window.TextBoxAccounts.Text).Take(3))
         Assert.Contains("LoginServer=127.0.0.1,2593", File.ReadAllLines(Path.Combine(Folder, "Login.cfg")))
         Assert.Equal("Your server is now ready to use. Close this form to save the changes", Ui.Messages.Last())
+
+        ' Files shorter than the lines that Finish looks at are copied as they are.
+        For Each box In {window.TextBoxSphereIni, window.TextBoxTables, window.TextBoxServTriggers}
+            File.WriteAllText(box.Text, "a" & vbLf & "b")
+        Next
+        Ui.Click(window, "ButtonContinue")
+        Ui.Click(window, "ButtonFinish")
+        Assert.Equal({"a", "b", ""}, File.ReadAllLines(window.TextBoxServTriggers.Text))
+        Assert.Equal(2, Ui.Messages.Where(Function(m) m.StartsWith("Your server is now ready")).Count())
     End Sub
 
     <Fact>
