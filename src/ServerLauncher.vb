@@ -138,58 +138,63 @@ Public Class ServerLauncher
                     Not System.IO.Directory.Exists(.LocalDirectory & "\docs") Or _
                     Not System.IO.Directory.Exists(.LocalDirectory & "\tools") Then
 
-                        System.IO.Directory.CreateDirectory(.LocalDirectory & "\accounts")
-                        Dim oWrite As System.IO.StreamWriter
-                        Dim oWrite2 As System.IO.StreamWriter
+                        ' Account and save files are written only into a folder made here, so existing ones are kept.
+                        If Not System.IO.Directory.Exists(.LocalDirectory & "\accounts") Then
+                            System.IO.Directory.CreateDirectory(.LocalDirectory & "\accounts")
+                            Dim oWrite As System.IO.StreamWriter
+                            Dim oWrite2 As System.IO.StreamWriter
 
-                        oWrite = New System.IO.StreamWriter(.LocalDirectory & "\accounts\sphereaccu.scp")
-                        oWrite.WriteLine()
-                        oWrite.WriteLine()
-                        oWrite.WriteLine()
-                        oWrite.WriteLine()
-                        oWrite.WriteLine()
-                        oWrite.Close()
+                            oWrite = New System.IO.StreamWriter(.LocalDirectory & "\accounts\sphereaccu.scp")
+                            oWrite.WriteLine()
+                            oWrite.WriteLine()
+                            oWrite.WriteLine()
+                            oWrite.WriteLine()
+                            oWrite.WriteLine()
+                            oWrite.Close()
 
-                        oWrite2 = New System.IO.StreamWriter(.LocalDirectory & "\accounts\sphereacct.scp")
-                        oWrite2.WriteLine()
-                        oWrite2.WriteLine()
-                        oWrite2.WriteLine()
-                        oWrite2.WriteLine()
-                        oWrite2.WriteLine()
-                        oWrite2.Close()
+                            oWrite2 = New System.IO.StreamWriter(.LocalDirectory & "\accounts\sphereacct.scp")
+                            oWrite2.WriteLine()
+                            oWrite2.WriteLine()
+                            oWrite2.WriteLine()
+                            oWrite2.WriteLine()
+                            oWrite2.WriteLine()
+                            oWrite2.Close()
+                        End If
 
-                        System.IO.Directory.CreateDirectory(.LocalDirectory & "\save")
-                        Dim oWrite3 As System.IO.StreamWriter
-                        Dim oWrite4 As System.IO.StreamWriter
-                        Dim oWrite5 As System.IO.StreamWriter
-                        Dim oWrite6 As System.IO.StreamWriter
-                        Dim oWrite7 As System.IO.StreamWriter
+                        If Not System.IO.Directory.Exists(.LocalDirectory & "\save") Then
+                            System.IO.Directory.CreateDirectory(.LocalDirectory & "\save")
+                            Dim oWrite3 As System.IO.StreamWriter
+                            Dim oWrite4 As System.IO.StreamWriter
+                            Dim oWrite5 As System.IO.StreamWriter
+                            Dim oWrite6 As System.IO.StreamWriter
+                            Dim oWrite7 As System.IO.StreamWriter
 
-                        oWrite3 = New System.IO.StreamWriter(.LocalDirectory & "\save\spheredata.scp")
-                        oWrite3.WriteLine()
-                        oWrite3.WriteLine("[EOF]")
-                        oWrite3.Close()
+                            oWrite3 = New System.IO.StreamWriter(.LocalDirectory & "\save\spheredata.scp")
+                            oWrite3.WriteLine()
+                            oWrite3.WriteLine("[EOF]")
+                            oWrite3.Close()
 
-                        oWrite4 = New System.IO.StreamWriter(.LocalDirectory & "\save\spherestatics.scp")
-                        oWrite4.WriteLine()
-                        oWrite4.WriteLine("[EOF]")
+                            oWrite4 = New System.IO.StreamWriter(.LocalDirectory & "\save\spherestatics.scp")
+                            oWrite4.WriteLine()
+                            oWrite4.WriteLine("[EOF]")
 
-                        oWrite4.Close()
+                            oWrite4.Close()
 
-                        oWrite5 = New System.IO.StreamWriter(.LocalDirectory & "\save\spherechars.scp")
-                        oWrite5.WriteLine()
-                        oWrite5.WriteLine("[EOF]")
-                        oWrite5.Close()
+                            oWrite5 = New System.IO.StreamWriter(.LocalDirectory & "\save\spherechars.scp")
+                            oWrite5.WriteLine()
+                            oWrite5.WriteLine("[EOF]")
+                            oWrite5.Close()
 
-                        oWrite6 = New System.IO.StreamWriter(.LocalDirectory & "\save\sphereworld.scp")
-                        oWrite6.WriteLine()
-                        oWrite6.WriteLine("[EOF]")
-                        oWrite6.Close()
+                            oWrite6 = New System.IO.StreamWriter(.LocalDirectory & "\save\sphereworld.scp")
+                            oWrite6.WriteLine()
+                            oWrite6.WriteLine("[EOF]")
+                            oWrite6.Close()
 
-                        oWrite7 = New System.IO.StreamWriter(.LocalDirectory & "\save\spheremultis.scp")
-                        oWrite7.WriteLine()
-                        oWrite7.WriteLine("[EOF]")
-                        oWrite7.Close()
+                            oWrite7 = New System.IO.StreamWriter(.LocalDirectory & "\save\spheremultis.scp")
+                            oWrite7.WriteLine()
+                            oWrite7.WriteLine("[EOF]")
+                            oWrite7.Close()
+                        End If
 
                         System.IO.Directory.CreateDirectory(.LocalDirectory & "\logs")
                         System.IO.Directory.CreateDirectory(.LocalDirectory & "\docs")
@@ -201,6 +206,14 @@ Public Class ServerLauncher
                         .Files.Add(New FileDownloader.FileInfo(line))
                     Next
                     .Start()
+                Else
+                    Me.ButtonStart.Image = Nothing
+                    Me.ButtonPause.Image = My.Resources.PauseButtonDisabled
+                    Me.ButtonResume.Image = My.Resources.ResumeButtonDisabled
+                    Me.ButtonStop.Image = My.Resources.StopButtonDisabled
+                    StartButtonEnabled = True
+                    PauseButtonEnabled = False
+                    StopButtonEnabled = False
                 End If
             End With
         End If
@@ -437,7 +450,11 @@ Public Class ServerLauncher
     End Sub
 
     Private Sub download_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles download.DownloadFileCompleted
-        MsgBox("Download succesful", MsgBoxStyle.Information)
+        If e.Error IsNot Nothing Then
+            MsgBox("Can't reach the file" & vbNewLine & e.Error.Message, MsgBoxStyle.Exclamation)
+        ElseIf Not e.Cancelled Then
+            MsgBox("Download succesful", MsgBoxStyle.Information)
+        End If
         UpdateForm.Close()
         Me.WindowState = FormWindowState.Normal
         UpdateForm.ProgressBarUpdate.Value = 0
@@ -457,7 +474,7 @@ Public Class ServerLauncher
             My.Computer.Network.DownloadFile("http://downloads.example/files/vserverlauncher.ver", VersionFile)
 
             Dim LastVersion As String = My.Computer.FileSystem.ReadAllText(VersionFile)
-            If AppVersion.ToString < LastVersion Then
+            If AppVersion < New Version(LastVersion.Trim()) Then
                 MsgBox("There is an update available. Current version: " & AppVersion.ToString & " - Last version: " & LastVersion, MsgBoxStyle.Information)
                 Me.WindowState = FormWindowState.Minimized
                 UpdateForm.Show()

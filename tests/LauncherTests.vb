@@ -138,14 +138,19 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
-    Public Sub FailedRequest_EndsTheRunAsCanceled()
+    Public Sub FailedRequest_EndsTheRunAsCanceled_AndKeepsTheServerFilesOfAnExistingFolder()
         Using server As New Server()
             Dim window = Launcher()
             Dim folder = Ui.TempDir()
+            Dim accounts = Path.Combine(folder, "sphere", "accounts")
+            Directory.CreateDirectory(accounts)
+            File.WriteAllText(Path.Combine(accounts, "sphereacct.scp"), "[admin]")
             Ui.Picks.Enqueue(folder)
             Ui.Click(window, "ButtonStart")
             Ui.WaitFor(Function() Ui.Ctl(Of Label)(window, "LabelCalcSizeAndURL").Text = "Download(s) canceled")
             Assert.Empty(Directory.GetFiles(Path.Combine(folder, "sphere")))
+            Assert.Equal("[admin]", File.ReadAllText(Path.Combine(accounts, "sphereacct.scp")))
+            Assert.True(Directory.Exists(Path.Combine(folder, "sphere", "tools")))
         End Using
     End Sub
 
@@ -163,9 +168,15 @@ Public Class LauncherTests
             Assert.Equal("There is an update available. Current version: 1.1.0.0 - Last version: 1.2.0.0", Ui.Messages(1))
             Assert.Equal(Data(300000), File.ReadAllBytes(zip))
 
-            server.Put("http://downloads.example/files/vserverlauncher.ver", System.Text.Encoding.ASCII.GetBytes("1.1.0.0"))
+            server.Put("http://downloads.example/files/vserverlauncher.ver", System.Text.Encoding.ASCII.GetBytes("1.1.0.0" & vbLf))
             window.CheckForUpdates()
             Assert.Equal("Program is up to date. Current version: 1.1.0.0", Ui.Messages.Last())
+
+            server.Put("http://downloads.example/files/vserverlauncher.ver", System.Text.Encoding.ASCII.GetBytes("1.2.0.0"))
+            File.Delete(Path.Combine(server.Root, "downloads.example", "files", "vserverlauncher.zip"))
+            window.CheckForUpdates()
+            Ui.WaitFor(Function() Ui.Messages.Last().StartsWith("Can't reach the file"))
+            Assert.Equal(1, Ui.Messages.Where(Function(m) m = "Download succesful").Count())
         End Using
         window.CheckForUpdates()
         Assert.StartsWith("Can't reach the file", Ui.Messages.Last())
