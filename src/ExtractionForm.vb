@@ -9,9 +9,13 @@ Public Class ExtractionForm
     ' Extract the script files with WinRAR
     Private Sub ButtonRarExtractScripts_Click(sender As System.Object, e As System.EventArgs) Handles ButtonRarExtractScripts.Click
         Dim WinrarApp As Microsoft.Win32.RegistryKey
-        ' WinRAR must be registered under this key, since OpenSubKey returns Nothing when it is
+        ' WinRAR registers its open command under this key. OpenSubKey returns Nothing when it is
         ' missing.
         WinrarApp = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("WinRAR\Shell\Open\Command")
+        If WinrarApp Is Nothing Then
+            MsgBox("WinRAR is not installed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
+            Exit Sub
+        End If
         Dim WinrarOpenValue As Object
         ' An empty name reads the key's default value, which is the open command line.
         WinrarOpenValue = WinrarApp.GetValue("")
@@ -38,10 +42,13 @@ Public Class ExtractionForm
 
         Dim Scriptprocess As New Process()
         Scriptprocess.StartInfo = ScriptExtractStartInfo
-        ' Start returns once WinRAR is launched and does not wait for it to finish.
         Scriptprocess.Start()
+        Scriptprocess.WaitForExit()
+        If Scriptprocess.ExitCode <> 0 Then
+            MsgBox("Extraction failed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
+            Exit Sub
+        End If
 
-        ' This shows as soon as WinRAR starts, so extraction may still be running.
         MsgBox("Extraction completed", MsgBoxStyle.Information, "vServerLauncher 2012")
     End Sub
 
@@ -49,6 +56,10 @@ Public Class ExtractionForm
     Private Sub ButtonRarExtractExe_Click(sender As System.Object, e As System.EventArgs) Handles ButtonRarExtractExe.Click
         Dim WinrarApp As Microsoft.Win32.RegistryKey
         WinrarApp = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("WinRAR\Shell\Open\Command")
+        If WinrarApp Is Nothing Then
+            MsgBox("WinRAR is not installed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
+            Exit Sub
+        End If
         Dim WinrarOpenValue As Object
         WinrarOpenValue = WinrarApp.GetValue("")
         Dim ConvertText = WinrarOpenValue.ToString
@@ -70,6 +81,11 @@ Public Class ExtractionForm
         Dim exeProcess As New Process()
         exeProcess.StartInfo = ExeExtractStartInfo
         exeProcess.Start()
+        exeProcess.WaitForExit()
+        If exeProcess.ExitCode <> 0 Then
+            MsgBox("Extraction failed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
+            Exit Sub
+        End If
 
         MsgBox("Extraction completed", MsgBoxStyle.Information, "vServerLauncher 2012")
     End Sub
@@ -78,6 +94,10 @@ Public Class ExtractionForm
     Private Sub ButtonRarExtractVscp_Click(sender As System.Object, e As System.EventArgs) Handles ButtonRarExtractVscp.Click
         Dim WinrarApp As Microsoft.Win32.RegistryKey
         WinrarApp = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("WinRAR\Shell\Open\Command")
+        If WinrarApp Is Nothing Then
+            MsgBox("WinRAR is not installed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
+            Exit Sub
+        End If
         Dim WinrarOpenValue As Object
         WinrarOpenValue = WinrarApp.GetValue("")
         Dim ConvertText = WinrarOpenValue.ToString
@@ -100,6 +120,11 @@ Public Class ExtractionForm
         Dim vscpProcess As New Process()
         vscpProcess.StartInfo = vscpExtractStartInfo
         vscpProcess.Start()
+        vscpProcess.WaitForExit()
+        If vscpProcess.ExitCode <> 0 Then
+            MsgBox("Extraction failed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
+            Exit Sub
+        End If
 
         MsgBox("Extraction completed", MsgBoxStyle.Information, "vServerLauncher 2012")
     End Sub
@@ -108,6 +133,10 @@ Public Class ExtractionForm
     Private Sub ButtonRarExtractAxis_Click(sender As System.Object, e As System.EventArgs) Handles ButtonRarExtractAxis.Click
         Dim WinrarApp As Microsoft.Win32.RegistryKey
         WinrarApp = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("WinRAR\Shell\Open\Command")
+        If WinrarApp Is Nothing Then
+            MsgBox("WinRAR is not installed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
+            Exit Sub
+        End If
         Dim WinrarOpenValue As Object
         WinrarOpenValue = WinrarApp.GetValue("")
         Dim ConvertText = WinrarOpenValue.ToString
@@ -130,6 +159,11 @@ Public Class ExtractionForm
         Dim axisProcess As New Process()
         axisProcess.StartInfo = axisExtractStartInfo
         axisProcess.Start()
+        axisProcess.WaitForExit()
+        If axisProcess.ExitCode <> 0 Then
+            MsgBox("Extraction failed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
+            Exit Sub
+        End If
 
         MsgBox("Extraction completed", MsgBoxStyle.Information, "vServerLauncher 2012")
     End Sub

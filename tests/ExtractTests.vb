@@ -45,7 +45,11 @@ Public Class ExtractTests
     End Sub
 
     <Fact>
-    Public Sub WinRarButtons_UnpackScriptsExecutableVscpAndAxis()
+    Public Sub WinRarButtons_UnpackScriptsExecutableVscpAndAxis_AndSayWhenWinRarIsMissing()
+        Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree("WinRAR", False)
+        Forms.ExtractionForm.Show()
+        Ui.Click(Forms.ExtractionForm, "ButtonRarExtractScripts")
+        Assert.Equal("WinRAR is not installed", Ui.Messages.Last())
         Dim register = Process.Start(New ProcessStartInfo(Path.Combine(Ui.BinDir(), "WinRAR.exe"), "/register") With {.UseShellExecute = False})
         register.WaitForExit()
         Dim folder = SphereFolder("spherewin32.zip", "vscp.zip", "axis.zip")
@@ -59,11 +63,11 @@ Public Class ExtractTests
         For Each button In {"ButtonRarExtractScripts", "ButtonRarExtractExe", "ButtonRarExtractVscp", "ButtonRarExtractAxis"}
             Ui.Click(extraction, button)
         Next
-        Ui.WaitFor(Function() Ui.Messages.Count = 5 AndAlso File.Exists(Path.Combine(scripts, "sphere_serv_triggers.scp")) AndAlso
+        Ui.WaitFor(Function() Ui.Messages.Count = 6 AndAlso File.Exists(Path.Combine(scripts, "sphere_serv_triggers.scp")) AndAlso
                        File.Exists(Path.Combine(folder, "spherewin32", "readme.txt")) AndAlso
                        File.Exists(Path.Combine(folder, "tools", "vscp", "readme.txt")) AndAlso
                        File.Exists(Path.Combine(folder, "tools", "axis", "readme.txt")))
-        Assert.All(Ui.Messages.Skip(1), Sub(m) Assert.Equal("Extraction completed", m))
+        Assert.All(Ui.Messages.Skip(2), Sub(m) Assert.Equal("Extraction completed", m))
     End Sub
 
     Private Shared Function IsSphereService(p As Process) As Boolean
