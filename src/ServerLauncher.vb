@@ -471,7 +471,7 @@ Public Class ServerLauncher
         End If
 
         Try
-            My.Computer.Network.DownloadFile("http://downloads.example/files/vserverlauncher.ver", VersionFile)
+            My.Computer.Network.DownloadFile("https://downloads.example/files/vserverlauncher.ver", VersionFile)
 
             Dim LastVersion As String = My.Computer.FileSystem.ReadAllText(VersionFile)
             If AppVersion < New Version(LastVersion.Trim()) Then
@@ -479,7 +479,7 @@ Public Class ServerLauncher
                 Me.WindowState = FormWindowState.Minimized
                 UpdateForm.Show()
                 Try
-                    download.DownloadFileAsync(New Uri("http://downloads.example/files/vserverlauncher.zip"), NewBinZip)
+                    download.DownloadFileAsync(New Uri("https://downloads.example/files/vserverlauncher.zip"), NewBinZip)
                 Catch ex As Exception
                     MsgBox("Can't reach the file" & vbNewLine & _
                            ex.Message, MsgBoxStyle.Exclamation)

@@ -165,6 +165,7 @@ Public Class LauncherTests
             Ui.Answers.Enqueue(DialogResult.Yes)
             window = Launcher()
             Ui.WaitFor(Function() Ui.Messages.Contains("Download succesful"))
+            Ui.WaitFor(Function() server.Log.Contains("GET https://downloads.example/files/vserverlauncher.zip 200 OK"))
             Assert.Equal("There is an update available. Current version: 1.1.0.0 - Last version: 1.2.0.0", Ui.Messages(1))
             Assert.Equal(Data(300000), File.ReadAllBytes(zip))
 

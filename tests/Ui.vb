@@ -86,14 +86,31 @@ Friend Class Server
     Implements IDisposable
 
     Public ReadOnly Root As String = Ui.TempDir()
+    ''' <summary>The server's lines, one a request: method, URL with https:// for TLS, status.</summary>
+    Public ReadOnly Log As New Concurrent.ConcurrentQueue(Of String)
     Private ReadOnly process As Process
+    Private Shared ReadOnly Certificate As String = MakeCertificate()
+
+    ' A self-signed certificate for the server's https answers, which only the tests trust.
+    Private Shared Function MakeCertificate() As String
+        Dim dir = Ui.TempDir()
+        For Each args In {"req -x509 -newkey rsa:2048 -nodes -keyout key.pem -out cert.pem -days 2 -subj /CN=downloads.example",
+                          "pkcs12 -export -in cert.pem -inkey key.pem -out cert.pfx -passout pass: -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1"}
+            Process.Start(New ProcessStartInfo("openssl", args) With {.WorkingDirectory = dir, .UseShellExecute = False}).WaitForExit()
+        Next
+        Dim trusted As New System.Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(dir, "cert.pem"))
+        ServicePointManager.ServerCertificateValidationCallback = Function(sender, cert, chain, errors) cert.GetCertHashString() = trusted.GetCertHashString()
+        Return Path.Combine(dir, "cert.pfx")
+    End Function
 
     Public Sub New()
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
         probe.Stop()
-        process = Process.Start(New ProcessStartInfo(Path.Combine(Ui.BinDir(), "StubServer.exe"), port & " """ & Root & """") With {.UseShellExecute = False})
+        process = Process.Start(New ProcessStartInfo(Path.Combine(Ui.BinDir(), "StubServer.exe"), port & " """ & Root & """ """ & Certificate & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        AddHandler process.OutputDataReceived, Sub(sender, e) If e.Data IsNot Nothing Then Log.Enqueue(e.Data)
+        process.BeginOutputReadLine()
         Ui.WaitFor(Function()
                        Try
                            Using client As New TcpClient("127.0.0.1", port)

@@ -1,19 +1,24 @@
 ' Stand-in for the download, update and IP-lookup servers that the program's URLs name, which
 ' can't be reached here: a small HTTP server on 127.0.0.1 that the program reaches through the
 ' http_proxy environment variable. GET and HEAD of http://HOST/PATH serve the file ROOT/HOST/PATH;
-' the IP lookup host automation.whatismyip.com answers with the caller's address.
-' Usage: mono StubServer.exe PORT ROOT
+' the IP lookup host automation.whatismyip.com answers with the caller's address. An https URL
+' comes as CONNECT HOST:443, answered with TLS under the certificate in PFX, then served the same.
+' Usage: mono StubServer.exe PORT ROOT [PFX]
 Imports System.IO
 Imports System.Net
+Imports System.Net.Security
+Imports System.Security.Cryptography.X509Certificates
 Imports System.Net.Sockets
 Imports System.Text
 Imports System.Threading
 
 Module StubServer
     Private Root As String
+    Private Certificate As X509Certificate2
 
     Sub Main(ByVal args() As String)
         Root = args(1)
+        If args.Length > 2 Then Certificate = New X509Certificate2(args(2), "")
         Dim listener As New TcpListener(IPAddress.Loopback, CInt(args(0)))
         listener.Start()
         Console.WriteLine("Serving " & Root & " on 127.0.0.1:" & args(0))
@@ -27,8 +32,9 @@ Module StubServer
     Private Sub Serve(ByVal client As TcpClient)
         Try
             Using client
-                Dim stream As NetworkStream = client.GetStream()
+                Dim stream As Stream = client.GetStream()
                 Dim reader As New StreamReader(stream, Encoding.ASCII)
+                Dim scheme As String = ""
                 ' Keeps the connection for the client's next request, as HTTP/1.1 clients expect.
                 Dim requestLine As String = reader.ReadLine()
                 While requestLine IsNot Nothing
@@ -39,6 +45,17 @@ Module StubServer
                         If line.StartsWith("Host:", StringComparison.OrdinalIgnoreCase) Then host = line.Substring(5).Trim().Split(":"c)(0)
                         line = reader.ReadLine()
                     End While
+                    If request(0) = "CONNECT" Then
+                        Dim established() As Byte = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                        stream.Write(established, 0, established.Length)
+                        Dim tls As New SslStream(stream)
+                        tls.AuthenticateAsServer(Certificate)
+                        stream = tls
+                        reader = New StreamReader(stream, Encoding.ASCII)
+                        scheme = "https://"
+                        requestLine = reader.ReadLine()
+                        Continue While
+                    End If
                     Dim target As String = request(1)
                     If target.StartsWith("http://") Then
                         Dim url As New Uri(target)
@@ -64,7 +81,7 @@ Module StubServer
                         stream.Write(headerBytes, 0, headerBytes.Length)
                         If request(0) <> "HEAD" Then body.CopyTo(stream)
                     End Using
-                    Console.WriteLine(request(0) & " " & host & target & " " & status)
+                    Console.WriteLine(request(0) & " " & scheme & host & target & " " & status)
                     requestLine = reader.ReadLine()
                 End While
             End Using
