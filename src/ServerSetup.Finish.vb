@@ -11,10 +11,10 @@ Partial Public Class ServerSetup
         Dim myAcctsLines As String = Settings.Accounts.Text
         Dim myTriggersLines As String = Settings.ServTriggers.Text
 
-        Dim iniSettings() As String = myIniLines.Split(Microsoft.VisualBasic.ChrW(10))
-        Dim tables() As String = myTablesLines.Split(Microsoft.VisualBasic.ChrW(10))
-        Dim accounts() As String = myAcctsLines.Split(Microsoft.VisualBasic.ChrW(10))
-        Dim triggers() As String = myTriggersLines.Split(Microsoft.VisualBasic.ChrW(10))
+        Dim iniSettings() As String = myIniLines.Split(ControlChars.Lf)
+        Dim tables() As String = myTablesLines.Split(ControlChars.Lf)
+        Dim accounts() As String = myAcctsLines.Split(ControlChars.Lf)
+        Dim triggers() As String = myTriggersLines.Split(ControlChars.Lf)
 
         ' === Declaramos los StringBuilders (Algo muy parecido a StringBuffer) que van a ir acumulando todos los datos.
         Dim builderIni, builderTables, builderTriggers, builderAccounts As StringBuilder
@@ -343,20 +343,20 @@ Partial Public Class ServerSetup
 
                     ' === Nota importante: Es la línea 38. En el IDE me marca la línea 39 porque entre scripts/maps/sphere_map5.scp y 	scripts/maps/sphere_map_points0_ml.scp hay un salto de línea. (#39).
                 ElseIf l = 38 AndAlso Settings.Tables.Lines.ElementAt(38).Contains("scripts/maps/sphere_map_points0_ml.scp") Then
-                    builderTables.Append("scripts/maps/sphere_map_points0_ml.scp" + Chr(13) + Chr(10))
+                    builderTables.Append("scripts/maps/sphere_map_points0_ml.scp" & ControlChars.NewLine)
 
                     ' === Inserto la línea scripts/maps/sphere_map_points2.scp
                 ElseIf l = 40 AndAlso Settings.Tables.Lines.ElementAt(40).Contains("scripts/maps/sphere_map_points2.scp") Then
-                    builderTables.Append("scripts/maps/sphere_map_points2.scp" + Chr(13) + Chr(10))
+                    builderTables.Append("scripts/maps/sphere_map_points2.scp" & ControlChars.NewLine)
 
                 ElseIf l = 41 AndAlso Settings.Tables.Lines.ElementAt(41).Contains("scripts/maps/sphere_map_points3.scp") Then
-                    builderTables.Append("scripts/maps/sphere_map_points3.scp" + Chr(13) + Chr(10))
+                    builderTables.Append("scripts/maps/sphere_map_points3.scp" & ControlChars.NewLine)
 
                 ElseIf l = 42 AndAlso Settings.Tables.Lines.ElementAt(42).Contains("scripts/maps/sphere_map_points4.scp") Then
-                    builderTables.Append("scripts/maps/sphere_map_points4.scp" + Chr(13) + Chr(10))
+                    builderTables.Append("scripts/maps/sphere_map_points4.scp" & ControlChars.NewLine)
 
                 ElseIf l = 43 AndAlso Settings.Tables.Lines.ElementAt(43).Contains("scripts/maps/sphere_map_points5.scp") Then
-                    builderTables.Append("scripts/maps/sphere_map_points5.scp" + Chr(13) + Chr(10))
+                    builderTables.Append("scripts/maps/sphere_map_points5.scp" & ControlChars.NewLine)
 
                 Else
                     builderTables.Append(tables(l))
