@@ -24,7 +24,6 @@ Public Class ServerLauncher
         'Add any initialization after the InitializeComponent() call.
 
         Me.Icon = My.Resources.TrayIcon
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ServerLauncher))
         Me.ActiveControl = Me.LabelFilesToDownload
 
         Me.ResumeLayout(False)
@@ -40,7 +39,6 @@ Public Class ServerLauncher
     Dim PauseButtonEnabled As Boolean = False
     Dim ResumeButtonEnabled As Boolean = False
     Dim StopButtonEnabled As Boolean = False
-    Dim oWrite As System.IO.StreamWriter
     Dim AppVersion As Version = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version
     Dim VersionFile As String = System.Windows.Forms.Application.StartupPath & "/vserverlauncher.ver"
     Dim NewBinZip As String = System.Windows.Forms.Application.StartupPath & "/vServerLauncher.zip"
@@ -389,7 +387,7 @@ Public Class ServerLauncher
         Me.LabelCalcSizeAndURL.Text = "Calculating file sizes..."
     End Sub
 
-    Private Sub downloader_CalculationFileSize(ByVal sender As Object, ByVal fileNumber As Integer) Handles downloader.CalculatingFileSize
+    Private Sub downloader_CalculatingFileSize(ByVal sender As Object, ByVal fileNumber As Integer) Handles downloader.CalculatingFileSize
         Me.LabelCalcSizeAndURL.Text = String.Format("Calculating file sizes - file {0} of {1}", fileNumber, downloader.Files.Count)
     End Sub
 
@@ -441,11 +439,11 @@ Public Class ServerLauncher
         Me.LabelSavingTo.Text = "-"
     End Sub
 
-    Private Sub cbUseProgress_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxCalculateTotalProgress.CheckedChanged
+    Private Sub CheckBoxCalculateTotalProgress_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxCalculateTotalProgress.CheckedChanged
         downloader.SupportsProgress = Me.CheckBoxCalculateTotalProgress.Checked
     End Sub
 
-    Private Sub cbDeleteCompletedFiles_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxDeleteWhenCancelled.CheckedChanged
+    Private Sub CheckBoxDeleteWhenCancelled_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxDeleteWhenCancelled.CheckedChanged
         downloader.DeleteCompletedFilesAfterCancel = Me.CheckBoxDeleteWhenCancelled.Checked
     End Sub
 
