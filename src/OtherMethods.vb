@@ -1,6 +1,6 @@
 Module OtherMethods
 
-    Private PF As ServerLauncher
+    Private LauncherWindow As ServerLauncher
 
     Sub ExitApplication()
         Application.Exit()
@@ -9,21 +9,21 @@ Module OtherMethods
     Sub ShowDialog()
         'Create and show the windows form unless it is already open
         Dim Result As Boolean
-        If Not (PF Is Nothing OrElse PF.IsDisposed) Then
+        If Not (LauncherWindow Is Nothing OrElse LauncherWindow.IsDisposed) Then
 
 
         Else
             Result = False
-            PF = New ServerLauncher()
+            LauncherWindow = New ServerLauncher()
             ' The default instance (My.Forms) that Decompression and ExtractionForm read is this window.
-            My.Forms.m_ServerLauncher = PF
+            My.Forms.m_ServerLauncher = LauncherWindow
             ' Blocks until the window closes; only an Abort result ends the application.
-            PF.ShowDialog()
-            Result = (PF.DialogResult = System.Windows.Forms.DialogResult.Abort)
+            LauncherWindow.ShowDialog()
+            Result = (LauncherWindow.DialogResult = System.Windows.Forms.DialogResult.Abort)
             ' Cleared so the next call opens a fresh window.
-            PF = Nothing
+            LauncherWindow = Nothing
             If Result Then
-                vServerLauncher.OtherMethods.ExitApplication()
+                ExitApplication()
             End If
         End If
     End Sub

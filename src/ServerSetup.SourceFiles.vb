@@ -22,10 +22,10 @@ Partial Public Class ServerSetup
         ' screen cursor plus mouse_offset: for a cursor at (500, 300) and an offset of (-20, -10),
         ' the form moves to (480, 290).
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            Dim mous_pos As Point
-            mous_pos = Control.MousePosition
-            mous_pos.Offset(mouse_offset.X, mouse_offset.Y)
-            Me.Location = mous_pos
+            Dim mouse_pos As Point
+            mouse_pos = Control.MousePosition
+            mouse_pos.Offset(mouse_offset.X, mouse_offset.Y)
+            Me.Location = mouse_pos
         End If
     End Sub
 
