@@ -3,7 +3,6 @@
 ''' folder shown in ServerLauncher.LabelFileLocation.
 ''' </summary>
 Public Class ExtractionForm
-    Private aPath As String = Application.StartupPath ' Application startup path
 
 #Region "Winrar extraction controls"
     ' Extract the script files with WinRAR
@@ -19,11 +18,11 @@ Public Class ExtractionForm
         Dim WinrarOpenValue As Object
         ' An empty name reads the key's default value, which is the open command line.
         WinrarOpenValue = WinrarApp.GetValue("")
-        Dim ConvertText = WinrarOpenValue.ToString
+        Dim WinrarPath = WinrarOpenValue.ToString
         ' Drops the first character and the last six. For example "C:\WinRAR\WinRAR.exe" "%1" (27
         ' characters) gives C:\WinRAR\WinRAR.exe (20). A value shorter than seven characters
         ' throws.
-        ConvertText = ConvertText.Substring(1, Len(ConvertText) - 7)
+        WinrarPath = WinrarPath.Substring(1, Len(WinrarPath) - 7)
         WinrarApp.Close()
 
         Dim ScriptExtractArg As String
@@ -34,17 +33,17 @@ Public Class ExtractionForm
         Dim ScriptExtractStartInfo As New ProcessStartInfo
         With ScriptExtractStartInfo
             .UseShellExecute = False
-            .FileName = ConvertText
+            .FileName = WinrarPath
             .Arguments = ScriptExtractArg
             .WindowStyle = ProcessWindowStyle.Hidden
             .WorkingDirectory = ServerLauncher.LabelFileLocation.Text
         End With
 
-        Dim Scriptprocess As New Process()
-        Scriptprocess.StartInfo = ScriptExtractStartInfo
-        Scriptprocess.Start()
-        Scriptprocess.WaitForExit()
-        If Scriptprocess.ExitCode <> 0 Then
+        Dim ScriptProcess As New Process()
+        ScriptProcess.StartInfo = ScriptExtractStartInfo
+        ScriptProcess.Start()
+        ScriptProcess.WaitForExit()
+        If ScriptProcess.ExitCode <> 0 Then
             MsgBox("Extraction failed", MsgBoxStyle.Exclamation, "vServerLauncher 2012")
             Exit Sub
         End If
@@ -62,8 +61,8 @@ Public Class ExtractionForm
         End If
         Dim WinrarOpenValue As Object
         WinrarOpenValue = WinrarApp.GetValue("")
-        Dim ConvertText = WinrarOpenValue.ToString
-        ConvertText = ConvertText.Substring(1, Len(ConvertText) - 7)
+        Dim WinrarPath = WinrarOpenValue.ToString
+        WinrarPath = WinrarPath.Substring(1, Len(WinrarPath) - 7)
         WinrarApp.Close()
 
         Dim ExeExtractArg As String
@@ -72,7 +71,7 @@ Public Class ExtractionForm
         Dim ExeExtractStartInfo As New ProcessStartInfo
         With ExeExtractStartInfo
             .UseShellExecute = False
-            .FileName = ConvertText
+            .FileName = WinrarPath
             .Arguments = ExeExtractArg
             .WindowStyle = ProcessWindowStyle.Hidden
             .WorkingDirectory = ServerLauncher.LabelFileLocation.Text
@@ -100,8 +99,8 @@ Public Class ExtractionForm
         End If
         Dim WinrarOpenValue As Object
         WinrarOpenValue = WinrarApp.GetValue("")
-        Dim ConvertText = WinrarOpenValue.ToString
-        ConvertText = ConvertText.Substring(1, Len(ConvertText) - 7)
+        Dim WinrarPath = WinrarOpenValue.ToString
+        WinrarPath = WinrarPath.Substring(1, Len(WinrarPath) - 7)
         WinrarApp.Close()
 
         Dim vscpExtractArg As String
@@ -111,7 +110,7 @@ Public Class ExtractionForm
         Dim vscpExtractStartInfo As New ProcessStartInfo
         With vscpExtractStartInfo
             .UseShellExecute = False
-            .FileName = ConvertText
+            .FileName = WinrarPath
             .Arguments = vscpExtractArg
             .WindowStyle = ProcessWindowStyle.Hidden
             .WorkingDirectory = ServerLauncher.LabelFileLocation.Text
@@ -139,8 +138,8 @@ Public Class ExtractionForm
         End If
         Dim WinrarOpenValue As Object
         WinrarOpenValue = WinrarApp.GetValue("")
-        Dim ConvertText = WinrarOpenValue.ToString
-        ConvertText = ConvertText.Substring(1, Len(ConvertText) - 7)
+        Dim WinrarPath = WinrarOpenValue.ToString
+        WinrarPath = WinrarPath.Substring(1, Len(WinrarPath) - 7)
         WinrarApp.Close()
 
         Dim axisExtractArg As String
@@ -150,7 +149,7 @@ Public Class ExtractionForm
         Dim axisExtractStartInfo As New ProcessStartInfo
         With axisExtractStartInfo
             .UseShellExecute = False
-            .FileName = ConvertText
+            .FileName = WinrarPath
             .Arguments = axisExtractArg
             .WindowStyle = ProcessWindowStyle.Hidden
             .WorkingDirectory = ServerLauncher.LabelFileLocation.Text
